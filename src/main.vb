@@ -1,0 +1,151 @@
+Imports System.IO
+Imports System.Net.Mail
+Imports System.Net
+
+Public Class main
+    Public networkList As DataTable = New DataTable("networkList")
+    Public userList As DataTable = New DataTable("userList")
+
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+        settings.ShowDialog()
+    End Sub
+
+    Private Sub ContactsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactsToolStripMenuItem.Click
+        contacts.ShowDialog()
+
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        Process.Start("http://textapp.example")
+    End Sub
+
+    Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
+        Process.Start("http://textapp.example/help/")
+    End Sub
+
+    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripMenuItem.Click
+        Process.Start("http://textapp.example/donate/")
+    End Sub
+
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ''Load Networks
+        If IsNothing(My.Settings.NetworkList) Then
+            userList.Columns.Add("Name")
+            userList.Columns.Add("Gateway")
+            My.Settings.NetworkList = userList
+        Else
+            userList = My.Settings.NetworkList
+        End If
+
+        ''Get each cellphone network name and gateway list, then ship into a data table
+        If File.Exists(My.Application.Info.DirectoryPath & "\networks.txt") Then
+            networkList.Columns.Add("Name")
+            networkList.Columns.Add("Gateway")
+            Dim networkNames As StreamReader = New StreamReader(My.Application.Info.DirectoryPath & "\networks.txt")
+            Dim nextNetwork As String
+            Dim nextNetworkComponents() As String
+
+            While networkNames.Peek <> -1
+                nextNetwork = networkNames.ReadLine()
+                ' Each line must read "Name,Gateway". A line with no comma has no second field and
+                ' throws, and any fields after the second are ignored.
+                nextNetworkComponents = nextNetwork.Split(",")
+                networkList.Rows.Add(nextNetworkComponents(0).ToString, nextNetworkComponents(1).ToString)
+            End While
+
+
+            ''Check if rows present in userList and match them to their existence in networkList, then remove those rows.
+            If userList.Rows.Count > 0 Then
+                Dim i As Integer
+                Dim userListRemove As Integer = 0
+                Dim rowFound As Integer
+
+                ' Drops from networkList every network whose Name already appears in the user's
+                ' saved list, so only networks not yet added remain there. i counts removals so
+                ' that rowFound - i still points at the same row after earlier rows have shifted
+                ' up.
+                For rowFound = 0 To networkList.Rows.Count - userListRemove - 1
+                    For Each userListRow As DataRow In My.Settings.NetworkList.Rows
+                        If networkList.Rows(rowFound - i)(0).ToString = userListRow(0).ToString Then
+                            networkList.Rows.RemoveAt(rowFound - i)
+                            i += 1
+                            Exit For
+                        End If
+                    Next
+
+                Next
+            End If
+        Else
+            MsgBox("The list of cellphone networks appears to be missing! Exiting!", MsgBoxStyle.Exclamation, Nothing)
+            Me.Close()
+        End If
+
+        ' The combo box shows the user's networks. The designer sets ValueMember to Gateway, so
+        ' SelectedValue is the gateway string.
+        NetworkBox.DataSource = userList
+
+        ''Load Contact List
+
+        If IsNothing(My.Settings.ContactList) Then
+
+
+            ' The column order matters because ContactList_MouseDown reads Number, Network and
+            ' Address by index 1, 2 and 3.
+            Dim contactTable As DataTable = New DataTable("ContactList")
+            contactTable.Columns.Add("Name")
+            contactTable.Columns.Add("Number")
+            contactTable.Columns.Add("Network")
+            contactTable.Columns.Add("Address")
+            My.Settings.ContactList = contactTable
+        End If
+
+        ContactList.DataSource = My.Settings.ContactList
+
+
+        ''Set textboxes and combo boxes empty and default value
+
+        NumberBox.Text = ""
+        NetworkBox.Text = "Select Network"
+        ContactList.Text = "Select Contact"
+
+    End Sub
+
+    Private Sub ContactList_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ContactList.MouseDown
+        ' SelectedIndex is -1 when no contact is chosen, and then nothing is filled in.
+        If ContactList.SelectedIndex.ToString > -1 Then
+            NetworkBox.Text = ""
+            NumberBox.Text = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(1).ToString
+            NetworkBox.SelectedText = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(2).ToString
+            NetworkBox.SelectedValue = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(3).ToString
+        End If
+    End Sub
+
+    Private Sub SendButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendButton.Click
+        Try
+            Dim sendMail As MailMessage = New MailMessage
+            ' A Name setting that cannot form a valid address makes MailAddress throw before
+            ' anything is sent.
+            sendMail.From = New MailAddress(My.Settings.Name.ToString() & "@textapp.example", My.Settings.Name.ToString)
+            sendMail.To.Add(NumberBox.Text.ToString & NetworkBox.SelectedValue.ToString)
+            sendMail.Subject = My.Settings.Name.ToString
+            sendMail.IsBodyHtml = False
+            sendMail.Body = MessageBox.Text.ToString
+            Dim client As SmtpClient = New SmtpClient(My.Settings.Server.ToString, My.Settings.Port.ToString)
+            client.Credentials = New NetworkCredential(My.Settings.Username.ToString, My.Settings.Password.ToString)
+            client.Send(sendMail)
+            MessageBox.Text = ""
+            MsgBox("Message sent!", MsgBoxStyle.Information, Nothing)
+        Catch ex As Exception
+            MsgBox("Message failed to send!", MsgBoxStyle.Exclamation, Nothing)
+            Debug.WriteLine(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+        Me.Close()
+    End Sub
+End Class
