@@ -145,6 +145,10 @@ Public Class main
         End Try
     End Sub
 
+    Private Sub ClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click
+        MessageBox.Text = ""
+    End Sub
+
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
     End Sub

@@ -10,16 +10,56 @@ Friend Module Harness
 
     ''' <summary>Gives My.Settings a fresh store: the test run's own user.config is deleted and reread.</summary>
     Sub FreshSettings()
-        Dim path As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
-        If File.Exists(path) Then File.Delete(path)
+        DeleteSettingsFile()
         My.Settings.Reload()
     End Sub
+
+    Sub DeleteSettingsFile()
+        Dim path As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+        If File.Exists(path) Then File.Delete(path)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a start of the program as a new process would: in an application domain of its own, so
+    ''' that My.Settings is first read by the program's main window and is saved when the program
+    ''' closes. Every call uses the same settings file.
+    ''' </summary>
+    Sub InOwnStart(start As CrossAppDomainDelegate)
+        Dim domain As AppDomain = AppDomain.CreateDomain("SynMessage", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            domain.SetData("start", start)
+            domain.DoCallBack(AddressOf RunStart)
+            If domain.GetData("failure") IsNot Nothing Then Throw New Exception(domain.GetData("failure").ToString())
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Sub
+
+    Private Sub RunStart()
+        Try
+            CType(AppDomain.CurrentDomain.GetData("start"), CrossAppDomainDelegate)()
+        Catch ex As Exception
+            AppDomain.CurrentDomain.SetData("failure", ex.ToString())
+        End Try
+    End Sub
+
+    ''' <summary>A settings table with the given columns and rows.</summary>
+    Function Table(name As String, columns As String(), ParamArray rows As String()()) As DataTable
+        Dim result As New DataTable(name)
+        For Each column As String In columns
+            result.Columns.Add(column)
+        Next
+        For Each row As String() In rows
+            result.Rows.Add(row)
+        Next
+        Return result
+    End Function
 
     ''' <summary>
     ''' Runs My.Application as the program's start does, on a thread of its own: My.Application and
     ''' My.Forms belong to a thread, so each run begins with new forms. Each step runs from a one-shot
     ''' timer of its own, so a step that opens a dialog or message box lets the next step run inside
-    ''' it. After the last step, the program is closed if it is still open.
+    ''' it. After the last step, or one that fails, the forms still open are closed one by one.
     ''' </summary>
     Sub RunProgram(ParamArray steps() As Action)
         Dim failure As Exception = Nothing
@@ -32,18 +72,17 @@ Friend Module Harness
                               AddHandler tick.Tick,
                                   Sub()
                                       tick.Stop()
-                                      If i = steps.Length Then
-                                          Application.ExitThread()
+                                      runNext()
+                                      If failure IsNot Nothing OrElse i = steps.Length Then
+                                          Dim open As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault()
+                                          If open IsNot Nothing Then open.Close() Else Application.ExitThread()
                                           Return
                                       End If
-                                      Dim current As Action = steps(i)
                                       i += 1
-                                      runNext()
                                       Try
-                                          current()
+                                          steps(i - 1)()
                                       Catch ex As Exception
-                                          If failure Is Nothing Then failure = ex
-                                          Application.ExitThread()
+                                          failure = ex
                                       End Try
                                   End Sub
                               tick.Start()
@@ -70,5 +109,48 @@ Friend Module Harness
     Sub MouseDown(target As Control)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
     End Sub
+
+    ''' <summary>Debian's aiosmtpd on a free port of 127.0.0.1, keeping what it receives in a Maildir.</summary>
+    Friend Class SmtpServer
+        Implements IDisposable
+
+        Public ReadOnly Port As Integer = FreePort()
+        Private ReadOnly maildir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Private ReadOnly server As Process
+
+        Sub New()
+            server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & Port & " -c aiosmtpd.handlers.Mailbox " & maildir) With {.UseShellExecute = False})
+            For i As Integer = 1 To 100
+                Try
+                    Using New Net.Sockets.TcpClient("127.0.0.1", Port)
+                    End Using
+                    Return
+                Catch ex As Net.Sockets.SocketException
+                    Thread.Sleep(100)
+                End Try
+            Next
+            Throw New TimeoutException("aiosmtpd did not start.")
+        End Sub
+
+        ''' <summary>The messages received, as they arrived.</summary>
+        Function Messages() As String()
+            Dim arrived As String = Path.Combine(maildir, "new")
+            If Not Directory.Exists(arrived) Then Return New String() {}
+            Return Directory.GetFiles(arrived).Select(Function(f) File.ReadAllText(f)).ToArray()
+        End Function
+
+        Sub Dispose() Implements IDisposable.Dispose
+            server.Kill()
+            server.WaitForExit()
+        End Sub
+    End Class
+
+    ''' <summary>A port of 127.0.0.1 that nothing listens on.</summary>
+    Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
 
 End Module

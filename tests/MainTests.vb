@@ -3,6 +3,9 @@ Imports System.IO
 ''' <summary>The main window: the start, Send, picking a contact, Clear and Exit.</summary>
 Public Class MainTests
 
+    Private Shared ReadOnly NetworkColumns As String() = {"Name", "Gateway"}
+    Private Shared ReadOnly ContactColumns As String() = {"Name", "Number", "Network", "Address"}
+
     Public Sub New()
         FreshSettings()
     End Sub
@@ -16,6 +19,117 @@ Public Class MainTests
                        Assert.Equal(0, My.Forms.main.userList.Rows.Count)
                        Assert.Equal(0, My.Forms.main.ContactList.Items.Count)
                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendMailsTheMessageToTheNumberAtTheNetworksGateway()
+        Using server As New SmtpServer()
+            UseServer(server.Port)
+            RunProgram(Sub()
+                           My.Forms.main.NumberBox.Text = "5551234567"
+                           My.Forms.main.NetworkBox.SelectedIndex = 1
+                           My.Forms.main.MessageBox.Text = "Running late"
+                           My.Forms.main.SendButton.PerformClick()
+                       End Sub,
+                       Answer("Message sent!"),
+                       Sub() Assert.Equal("", My.Forms.main.MessageBox.Text))
+            Dim mail As String = Assert.Single(server.Messages())
+            Assert.Contains("X-RcptTo: 5551234567@tmomail.net", mail)
+            Assert.Contains("X-MailFrom: Tester@textapp.example", mail)
+            Assert.Matches("From: ""?Tester""? <Tester@textapp.example>", mail)
+            Assert.Contains("Subject: Tester", mail)
+            Assert.EndsWith(vbLf & "Running late", mail.TrimEnd())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SendWithoutNetworkOrServerFailsAndKeepsTheMessage()
+        Using server As New SmtpServer()
+            UseServer(server.Port)
+            My.Settings.NetworkList = Nothing
+            RunProgram(Sub()
+                           My.Forms.main.NumberBox.Text = "5551234567"
+                           My.Forms.main.MessageBox.Text = "Running late"
+                           My.Forms.main.SendButton.PerformClick()
+                       End Sub,
+                       Answer("Message failed to send!"),
+                       Sub()
+                           My.Forms.main.userList.Rows.Add("Verizon", "@vtext.com")
+                           My.Forms.main.NetworkBox.SelectedIndex = 0
+                           My.Settings.Port = FreePort().ToString()
+                           My.Forms.main.SendButton.PerformClick()
+                       End Sub,
+                       Answer("Message failed to send!"),
+                       Sub() Assert.Equal("Running late", My.Forms.main.MessageBox.Text))
+            Assert.Empty(server.Messages())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAContactFillsItsNumberAndNetwork()
+        My.Settings.NetworkList = Table("userList", NetworkColumns, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
+        My.Settings.ContactList = Table("ContactList", ContactColumns, {"Ann", "5550001111", "Verizon", "@vtext.com"}, {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
+        RunProgram(Sub()
+                       My.Forms.main.ContactList.SelectedIndex = 1
+                       MouseDown(My.Forms.main.ContactList)
+                       Assert.Equal("5550002222", My.Forms.main.NumberBox.Text)
+                       Assert.Equal("@tmomail.net", My.Forms.main.NetworkBox.SelectedValue)
+                       Assert.Equal("T-Mobile", My.Forms.main.NetworkBox.Text)
+                       My.Forms.main.ContactList.SelectedIndex = 0
+                       MouseDown(My.Forms.main.ContactList)
+                       Assert.Equal("5550001111", My.Forms.main.NumberBox.Text)
+                       Assert.Equal("@vtext.com", My.Forms.main.NetworkBox.SelectedValue)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesTheMessage()
+        RunProgram(Sub()
+                       My.Forms.main.NumberBox.Text = "5551234567"
+                       My.Forms.main.MessageBox.Text = "Running late"
+                       My.Forms.main.ClearButton.PerformClick()
+                       Assert.Equal("", My.Forms.main.MessageBox.Text)
+                       Assert.Equal("5551234567", My.Forms.main.NumberBox.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheProgramAndTheNextStartHasItsSettings()
+        InOwnStart(AddressOf FirstStart)
+        InOwnStart(AddressOf NextStart)
+    End Sub
+
+    Private Shared Sub FirstStart()
+        DeleteSettingsFile()
+        Dim window As main = Nothing
+        RunProgram(Sub()
+                       window = My.Forms.main
+                       window.userList.Rows.Add("Verizon", "@vtext.com")
+                       My.Settings.ContactList.Rows.Add("Ann", "5550001111", "Verizon", "@vtext.com")
+                       My.Settings.Server = "127.0.0.1"
+                       window.ExitToolStripMenuItem.PerformClick()
+                       Assert.True(window.IsDisposed)
+                   End Sub)
+    End Sub
+
+    Private Shared Sub NextStart()
+        RunProgram(Sub()
+                       Dim window As main = My.Forms.main
+                       Assert.Equal("Verizon", Assert.Single(window.userList.Rows.Cast(Of DataRow)())("Name"))
+                       Assert.DoesNotContain(window.networkList.Rows.Cast(Of DataRow)(), Function(r) r("Name").ToString() = "Verizon")
+                       Assert.Equal("Ann", Assert.Single(My.Settings.ContactList.Rows.Cast(Of DataRow)())("Name"))
+                       Assert.Equal("127.0.0.1", My.Settings.Server)
+                       window.ExitButton.PerformClick()
+                       Assert.True(window.IsDisposed)
+                   End Sub)
+    End Sub
+
+    ''' <summary>Settings for sending through the local server: as Tester, with Verizon and T-Mobile in use.</summary>
+    Private Shared Sub UseServer(port As Integer)
+        My.Settings.Server = "127.0.0.1"
+        My.Settings.Port = port.ToString()
+        My.Settings.Name = "Tester"
+        My.Settings.NetworkList = Table("userList", NetworkColumns, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
     End Sub
 
 End Class
