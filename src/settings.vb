@@ -20,13 +20,15 @@ Public Class settings
 
         ' The column order here matches the value order in AddServerButton_Click.
         If IsNothing(My.Settings.ServerList) Then
-            'Initialise a blank servertable
-            ServerList.Columns.Add("ServerName")
-            ServerList.Columns.Add("Server")
-            ServerList.Columns.Add("Port")
-            ServerList.Columns.Add("Name")
-            ServerList.Columns.Add("Username")
-            ServerList.Columns.Add("Password")
+            'Initialise a blank servertable (once: Load runs at every ShowDialog of this same form)
+            If ServerList.Columns.Count = 0 Then
+                ServerList.Columns.Add("ServerName")
+                ServerList.Columns.Add("Server")
+                ServerList.Columns.Add("Port")
+                ServerList.Columns.Add("Name")
+                ServerList.Columns.Add("Username")
+                ServerList.Columns.Add("Password")
+            End If
         Else
             ServerList = My.Settings.ServerList
         End If
@@ -120,16 +122,17 @@ Public Class settings
                 index += 1
             Next
 
-            If ServerList.Rows.Count - 1 > 0 Then
-                ' When the deleted row is first, index - 1 is -1, which clears the selection and
+            ' The row goes first: removing it moves the bound combo's selection itself.
+            ServerList.Rows.RemoveAt(index)
+            ServerList.AcceptChanges()
+
+            If ServerList.Rows.Count > 0 Then
+                ' When the deleted row was first, index - 1 is -1, which clears the selection and
                 ' refills the boxes from the saved settings.
                 ServerComboBox.SelectedIndex = index - 1
             Else
                 ServerComboBox.Text = "Add a server"
             End If
-
-            ServerList.Rows.RemoveAt(index)
-            ServerList.AcceptChanges()
         End If
     End Sub
 

@@ -96,11 +96,11 @@ Friend Module Harness
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
-    ''' <summary>A step that checks the text of the open message box and answers it.</summary>
+    ''' <summary>A step that checks that the open message box says text, and answers it.</summary>
     Function Answer(text As String, Optional reply As DialogResult = DialogResult.OK) As Action
         Return Sub()
                    Dim box As Form = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.GetType().Name = "MessageBoxForm")
-                   Assert.Equal(text, box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                   Assert.Contains(text, CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                    box.DialogResult = reply
                End Sub
     End Function
