@@ -105,9 +105,9 @@ Friend Module Harness
                End Sub
     End Function
 
-    ''' <summary>Presses the mouse on a control, as a click on it does.</summary>
-    Sub MouseDown(target As Control)
-        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    ''' <summary>Presses the mouse on a control at a point of it (its top left corner by default), as a click there does.</summary>
+    Sub MouseDown(target As Control, Optional at As Drawing.Point = Nothing)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, at.X + 1, at.Y + 1, 0)})
     End Sub
 
     ''' <summary>Debian's aiosmtpd on a free port of 127.0.0.1, keeping what it receives in a Maildir.</summary>

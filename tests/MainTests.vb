@@ -104,9 +104,23 @@ Public Class MainTests
         Dim window As main = Nothing
         RunProgram(Sub()
                        window = My.Forms.main
-                       window.userList.Rows.Add("Verizon", "@vtext.com")
-                       My.Settings.ContactList.Rows.Add("Ann", "5550001111", "Verizon", "@vtext.com")
-                       My.Settings.Server = "127.0.0.1"
+                       window.SettingsToolStripMenuItem.PerformClick()
+                   End Sub,
+                   Sub()
+                       My.Forms.settings.ServerBox.Text = "127.0.0.1"
+                       My.Forms.settings.AvailableList.SelectedIndex = Array.IndexOf(window.networkList.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).ToArray(), "Verizon")
+                       My.Forms.settings.AddButton.PerformClick()
+                       My.Forms.settings.AcceptButton.PerformClick()
+                   End Sub,
+                   Sub() window.ContactsToolStripMenuItem.PerformClick(),
+                   Sub()
+                       My.Forms.contacts.AddNameBox.Text = "Ann"
+                       My.Forms.contacts.AddNumberBox.Text = "5550001111"
+                       My.Forms.contacts.AddNetworkBox.SelectedIndex = 0
+                       My.Forms.contacts.AddButton.PerformClick()
+                       My.Forms.contacts.CloseButton.PerformClick()
+                   End Sub,
+                   Sub()
                        window.ExitToolStripMenuItem.PerformClick()
                        Assert.True(window.IsDisposed)
                    End Sub)
