@@ -3,7 +3,7 @@ Public Class ContactsTests
 
     Public Sub New()
         FreshSettings()
-        My.Settings.NetworkList = Table("userList", {"Name", "Gateway"}, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
+        My.Settings.NetworkList = TwoNetworks()
     End Sub
 
     Private Shared Sub OpenContacts()
@@ -50,8 +50,7 @@ Public Class ContactsTests
 
     <Fact>
     Public Sub AContactClickedIsShownAndRemovedAfterYes()
-        My.Settings.ContactList = Table("ContactList", {"Name", "Number", "Network", "Address"},
-                                        {"Ann", "5550001111", "Verizon", "@vtext.com"},
+        My.Settings.ContactList = ContactTable({"Ann", "5550001111", "Verizon", "@vtext.com"},
                                         {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
         Dim removeBob = Sub()
                             MouseDown(My.Forms.contacts.ContactList, My.Forms.contacts.ContactList.GetItemRectangle(1).Location)
@@ -62,7 +61,7 @@ Public Class ContactsTests
                    removeBob, Answer("Are you sure you want to remove Bob", DialogResult.No),
                    Sub() Assert.Equal(2, My.Settings.ContactList.Rows.Count),
                    removeBob, Answer("Are you sure you want to remove Bob", DialogResult.Yes),
-                   Sub() Assert.Equal("Ann", Assert.Single(My.Settings.ContactList.Rows.Cast(Of DataRow)())("Name")))
+                   Sub() Assert.Equal({"Ann"}, Names(My.Settings.ContactList)))
     End Sub
 
 End Class

@@ -43,8 +43,17 @@ Friend Module Harness
         End Try
     End Sub
 
-    ''' <summary>A settings table with the given columns and rows.</summary>
-    Function Table(name As String, columns As String(), ParamArray rows As String()()) As DataTable
+    ''' <summary>Networks in use, as the settings keep them: Verizon and T-Mobile.</summary>
+    Function TwoNetworks() As DataTable
+        Return Table("userList", {"Name", "Gateway"}, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
+    End Function
+
+    ''' <summary>A contact list, as the settings keep it.</summary>
+    Function ContactTable(ParamArray rows As String()()) As DataTable
+        Return Table("ContactList", {"Name", "Number", "Network", "Address"}, rows)
+    End Function
+
+    Private Function Table(name As String, columns As String(), ParamArray rows As String()()) As DataTable
         Dim result As New DataTable(name)
         For Each column As String In columns
             result.Columns.Add(column)
@@ -53,6 +62,11 @@ Friend Module Harness
             result.Rows.Add(row)
         Next
         Return result
+    End Function
+
+    ''' <summary>The names in a network or contact list, in order.</summary>
+    Function Names(list As DataTable) As String()
+        Return list.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).ToArray()
     End Function
 
     ''' <summary>

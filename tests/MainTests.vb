@@ -3,19 +3,16 @@ Imports System.IO
 ''' <summary>The main window: the start, Send, picking a contact, Clear and Exit.</summary>
 Public Class MainTests
 
-    Private Shared ReadOnly NetworkColumns As String() = {"Name", "Gateway"}
-    Private Shared ReadOnly ContactColumns As String() = {"Name", "Number", "Network", "Address"}
-
     Public Sub New()
         FreshSettings()
     End Sub
 
     <Fact>
     Public Sub StartShowsTheNetworksOfNetworksTxtAndNoContacts()
-        Dim names = File.ReadAllLines(Path.Combine(My.Application.Info.DirectoryPath, "networks.txt")).Select(Function(l) l.Split(","c)(0)).ToArray()
+        Dim expected = File.ReadAllLines(Path.Combine(My.Application.Info.DirectoryPath, "networks.txt")).Select(Function(l) l.Split(","c)(0)).ToArray()
         RunProgram(Sub()
                        Assert.True(My.Forms.main.Visible)
-                       Assert.Equal(names, My.Forms.main.networkList.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).ToArray())
+                       Assert.Equal(expected, Names(My.Forms.main.networkList))
                        Assert.Equal(0, My.Forms.main.userList.Rows.Count)
                        Assert.Equal(0, My.Forms.main.ContactList.Items.Count)
                    End Sub)
@@ -67,8 +64,8 @@ Public Class MainTests
 
     <Fact>
     Public Sub PickingAContactFillsItsNumberAndNetwork()
-        My.Settings.NetworkList = Table("userList", NetworkColumns, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
-        My.Settings.ContactList = Table("ContactList", ContactColumns, {"Ann", "5550001111", "Verizon", "@vtext.com"}, {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
+        My.Settings.NetworkList = TwoNetworks()
+        My.Settings.ContactList = ContactTable({"Ann", "5550001111", "Verizon", "@vtext.com"}, {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
         RunProgram(Sub()
                        My.Forms.main.ContactList.SelectedIndex = 1
                        MouseDown(My.Forms.main.ContactList)
@@ -108,7 +105,7 @@ Public Class MainTests
                    End Sub,
                    Sub()
                        My.Forms.settings.ServerBox.Text = "127.0.0.1"
-                       My.Forms.settings.AvailableList.SelectedIndex = Array.IndexOf(window.networkList.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).ToArray(), "Verizon")
+                       My.Forms.settings.AvailableList.SelectedIndex = Array.IndexOf(Names(window.networkList), "Verizon")
                        My.Forms.settings.AddButton.PerformClick()
                        My.Forms.settings.AcceptButton.PerformClick()
                    End Sub,
@@ -129,9 +126,9 @@ Public Class MainTests
     Private Shared Sub NextStart()
         RunProgram(Sub()
                        Dim window As main = My.Forms.main
-                       Assert.Equal("Verizon", Assert.Single(window.userList.Rows.Cast(Of DataRow)())("Name"))
-                       Assert.DoesNotContain(window.networkList.Rows.Cast(Of DataRow)(), Function(r) r("Name").ToString() = "Verizon")
-                       Assert.Equal("Ann", Assert.Single(My.Settings.ContactList.Rows.Cast(Of DataRow)())("Name"))
+                       Assert.Equal({"Verizon"}, Names(window.userList))
+                       Assert.DoesNotContain("Verizon", Names(window.networkList))
+                       Assert.Equal({"Ann"}, Names(My.Settings.ContactList))
                        Assert.Equal("127.0.0.1", My.Settings.Server)
                        window.ExitButton.PerformClick()
                        Assert.True(window.IsDisposed)
@@ -143,7 +140,7 @@ Public Class MainTests
         My.Settings.Server = "127.0.0.1"
         My.Settings.Port = port.ToString()
         My.Settings.Name = "Tester"
-        My.Settings.NetworkList = Table("userList", NetworkColumns, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
+        My.Settings.NetworkList = TwoNetworks()
     End Sub
 
 End Class

@@ -5,10 +5,6 @@ Public Class SettingsTests
         FreshSettings()
     End Sub
 
-    Private Shared Function Names(list As DataTable) As String()
-        Return list.Rows.Cast(Of DataRow)().Select(Function(r) r("Name").ToString()).ToArray()
-    End Function
-
     Private Shared Sub OpenSettings()
         My.Forms.main.SettingsToolStripMenuItem.PerformClick()
     End Sub
@@ -32,9 +28,8 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub RemovingANetworkThatContactsUseAsksAndYesRemovesThoseContacts()
-        My.Settings.NetworkList = Table("userList", {"Name", "Gateway"}, {"Verizon", "@vtext.com"}, {"T-Mobile", "@tmomail.net"})
-        My.Settings.ContactList = Table("ContactList", {"Name", "Number", "Network", "Address"},
-                                        {"Ann", "5550001111", "Verizon", "@vtext.com"},
+        My.Settings.NetworkList = TwoNetworks()
+        My.Settings.ContactList = ContactTable({"Ann", "5550001111", "Verizon", "@vtext.com"},
                                         {"Bob", "5550002222", "T-Mobile", "@tmomail.net"},
                                         {"Cat", "5550003333", "Verizon", "@vtext.com"})
         Dim removeVerizon = Sub()
