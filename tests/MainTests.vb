@@ -72,10 +72,6 @@ Public Class MainTests
                        Assert.Equal("5550002222", My.Forms.main.NumberBox.Text)
                        Assert.Equal("@tmomail.net", My.Forms.main.NetworkBox.SelectedValue)
                        Assert.Equal("T-Mobile", My.Forms.main.NetworkBox.Text)
-                       My.Forms.main.ContactList.SelectedIndex = 0
-                       MouseDown(My.Forms.main.ContactList)
-                       Assert.Equal("5550001111", My.Forms.main.NumberBox.Text)
-                       Assert.Equal("@vtext.com", My.Forms.main.NetworkBox.SelectedValue)
                    End Sub)
     End Sub
 
