@@ -9,6 +9,10 @@ Public Class SettingsTests
         My.Forms.main.SettingsToolStripMenuItem.PerformClick()
     End Sub
 
+    Private Shared Function Boxes(dialog As settings) As String()
+        Return {dialog.ServerBox.Text, dialog.PortBox.Text, dialog.NameBox.Text, dialog.UsernameBox.Text, dialog.PasswordBox.Text}
+    End Function
+
     <Fact>
     Public Sub AddAndRemoveMoveANetworkNoContactUses()
         RunProgram(AddressOf OpenSettings,
@@ -63,7 +67,7 @@ Public Class SettingsTests
         RunProgram(AddressOf OpenSettings,
                    Sub()
                        Dim dialog As settings = My.Forms.settings
-                       Assert.Equal({"mail.example", "25", "Ann", "ann", "secret"}, {dialog.ServerBox.Text, dialog.PortBox.Text, dialog.NameBox.Text, dialog.UsernameBox.Text, dialog.PasswordBox.Text})
+                       Assert.Equal({"mail.example", "25", "Ann", "ann", "secret"}, Boxes(dialog))
                        dialog.ServerBox.Text = "127.0.0.1"
                        dialog.CancelButton.PerformClick()
                        Assert.False(dialog.Visible)
@@ -91,7 +95,6 @@ Public Class SettingsTests
     <Fact>
     Public Sub ServerProfilesAreAddedChosenAndDeleted()
         My.Settings.Server = "saved.example"
-        Dim boxes As Func(Of String()) = Function() {My.Forms.settings.ServerBox.Text, My.Forms.settings.PortBox.Text, My.Forms.settings.NameBox.Text, My.Forms.settings.UsernameBox.Text, My.Forms.settings.PasswordBox.Text}
         Dim addProfile = Sub(values As String())
                              Dim dialog As settings = My.Forms.settings
                              dialog.ServerComboBox.Text = values(0)
@@ -111,11 +114,11 @@ Public Class SettingsTests
                        addProfile({"Club", "club.example", "2525", "Cat", "cat", "c"})
                        Assert.Equal({"Home", "Work", "Club"}, profiles())
                        dialog.ServerComboBox.SelectedIndex = 0
-                       Assert.Equal({"home.example", "25", "Ann", "ann", "a"}, boxes())
+                       Assert.Equal({"home.example", "25", "Ann", "ann", "a"}, Boxes(dialog))
                        dialog.ServerComboBox.SelectedIndex = 2
                        dialog.DeleteServerButton.PerformClick()
                        Assert.Equal({"Home", "Work"}, profiles())
-                       Assert.Equal({"work.example", "587", "Bob", "bob", "b"}, boxes())
+                       Assert.Equal({"work.example", "587", "Bob", "bob", "b"}, Boxes(dialog))
                        dialog.ServerComboBox.SelectedIndex = 0
                        dialog.DeleteServerButton.PerformClick()
                        Assert.Equal({"Work"}, profiles())
