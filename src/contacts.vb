@@ -66,7 +66,7 @@ Public Class contacts
     End Sub
 
     Private Sub RemoveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveButton.Click
-        If MsgBox("Are you sure you want to remove " & RemoveNameBox.Text.ToString, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If ContactList.SelectedIndex > -1 AndAlso MsgBox("Are you sure you want to remove " & ContactList.Text.ToString, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' The list index equals the settings row index only because the list is bound directly
             ' to that table.
             My.Settings.ContactList.Rows.RemoveAt(ContactList.SelectedIndex.ToString)

@@ -49,7 +49,7 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
-    Public Sub AContactClickedIsShownAndRemovedAfterYes()
+    Public Sub AContactClickedIsShownAndTheChosenOneRemovedAfterYes()
         My.Settings.ContactList = ContactTable({"Ann", "5550001111", "Verizon", "@vtext.com"},
                                         {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
         Dim removeBob = Sub()
@@ -61,7 +61,13 @@ Public Class ContactsTests
                    removeBob, Answer("Are you sure you want to remove Bob", DialogResult.No),
                    Sub() Assert.Equal(2, My.Settings.ContactList.Rows.Count),
                    removeBob, Answer("Are you sure you want to remove Bob", DialogResult.Yes),
-                   Sub() Assert.Equal({"Ann"}, Names(My.Settings.ContactList)))
+                   Sub() My.Forms.contacts.RemoveButton.PerformClick(),
+                   Answer("Are you sure you want to remove Ann", DialogResult.Yes),
+                   Sub()
+                       Assert.Empty(My.Settings.ContactList.Rows)
+                       My.Forms.contacts.RemoveButton.PerformClick()
+                   End Sub,
+                   Sub() Assert.DoesNotContain("MessageBoxForm", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name)))
     End Sub
 
 End Class
