@@ -93,8 +93,8 @@ Public Class main
         If IsNothing(My.Settings.ContactList) Then
 
 
-            ' The column order matters because ContactList_MouseDown reads Number, Network and
-            ' Address by index 1, 2 and 3.
+            ' The column order matters because ContactList_SelectionChangeCommitted reads Number,
+            ' Network and Address by index 1, 2 and 3.
             Dim contactTable As DataTable = New DataTable("ContactList")
             contactTable.Columns.Add("Name")
             contactTable.Columns.Add("Number")
@@ -114,7 +114,7 @@ Public Class main
 
     End Sub
 
-    Private Sub ContactList_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ContactList.MouseDown
+    Private Sub ContactList_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactList.SelectionChangeCommitted
         ' SelectedIndex is -1 when no contact is chosen, and then nothing is filled in.
         If ContactList.SelectedIndex.ToString > -1 Then
             NetworkBox.Text = ""

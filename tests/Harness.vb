@@ -124,6 +124,12 @@ Friend Module Harness
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, at.X + 1, at.Y + 1, 0)})
     End Sub
 
+    ''' <summary>Chooses an item of a combo box's drop-down list, as a click on it does.</summary>
+    Sub Pick(combo As ComboBox, index As Integer)
+        combo.SelectedIndex = index
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(combo, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Debian's aiosmtpd on a free port of 127.0.0.1, keeping what it receives in a Maildir.</summary>
     Friend Class SmtpServer
         Implements IDisposable

@@ -67,8 +67,8 @@ Public Class MainTests
         My.Settings.NetworkList = TwoNetworks()
         My.Settings.ContactList = ContactTable({"Ann", "5550001111", "Verizon", "@vtext.com"}, {"Bob", "5550002222", "T-Mobile", "@tmomail.net"})
         RunProgram(Sub()
-                       My.Forms.main.ContactList.SelectedIndex = 1
                        MouseDown(My.Forms.main.ContactList)
+                       Pick(My.Forms.main.ContactList, 1)
                        Assert.Equal("5550002222", My.Forms.main.NumberBox.Text)
                        Assert.Equal("@tmomail.net", My.Forms.main.NetworkBox.SelectedValue)
                        Assert.Equal("T-Mobile", My.Forms.main.NetworkBox.Text)
