@@ -136,6 +136,8 @@ Public Class main
             sendMail.Body = MessageBox.Text.ToString
             Dim client As SmtpClient = New SmtpClient(My.Settings.Server.ToString, My.Settings.Port.ToString)
             client.Credentials = New NetworkCredential(My.Settings.Username.ToString, My.Settings.Password.ToString)
+            ' A login goes to the server only over TLS (STARTTLS).
+            client.EnableSsl = My.Settings.Username.ToString <> ""
             client.Send(sendMail)
             MessageBox.Text = ""
             MsgBox("Message sent!", MsgBoxStyle.Information, Nothing)

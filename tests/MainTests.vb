@@ -40,7 +40,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub SendWithoutNetworkOrServerFailsAndKeepsTheMessage()
+    Public Sub SendWithoutNetworkOrServerOrWithALoginAndNoTlsFailsAndKeepsTheMessage()
         Using server As New SmtpServer()
             UseServer(server.Port)
             My.Settings.NetworkList = Nothing
@@ -54,6 +54,12 @@ Public Class MainTests
                            My.Forms.main.userList.Rows.Add("Verizon", "@vtext.com")
                            My.Forms.main.NetworkBox.SelectedIndex = 0
                            My.Settings.Port = FreePort().ToString()
+                           My.Forms.main.SendButton.PerformClick()
+                       End Sub,
+                       Answer("Message failed to send!"),
+                       Sub()
+                           My.Settings.Port = server.Port.ToString()
+                           My.Settings.Username = "tester"
                            My.Forms.main.SendButton.PerformClick()
                        End Sub,
                        Answer("Message failed to send!"),
