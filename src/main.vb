@@ -51,11 +51,12 @@ Public Class main
 
             While networkNames.Peek <> -1
                 nextNetwork = networkNames.ReadLine()
-                ' Each line must read "Name,Gateway". A line with no comma has no second field and
-                ' throws, and any fields after the second are ignored.
+                ' Each line must read "Name,Gateway". A line with no comma (a blank one too) is
+                ' skipped, and any fields after the second are ignored.
                 nextNetworkComponents = nextNetwork.Split(",")
-                networkList.Rows.Add(nextNetworkComponents(0).ToString, nextNetworkComponents(1).ToString)
+                If nextNetworkComponents.Length > 1 Then networkList.Rows.Add(nextNetworkComponents(0).ToString, nextNetworkComponents(1).ToString)
             End While
+            networkNames.Close()
 
 
             ''Check if rows present in userList and match them to their existence in networkList, then remove those rows.
