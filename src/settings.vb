@@ -5,7 +5,7 @@ Public Class settings
     ''' Changes to main.userList, main.networkList and the contact list are applied immediately, so
     ''' closing here does not undo them.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Me.Close()
     End Sub
 
