@@ -54,7 +54,7 @@ Public Class main
                 ' Each line must read "Name,Gateway". A line with no comma (a blank one too) is
                 ' skipped, and any fields after the second are ignored.
                 nextNetworkComponents = nextNetwork.Split(",")
-                If nextNetworkComponents.Length > 1 Then networkList.Rows.Add(nextNetworkComponents(0).ToString, nextNetworkComponents(1).ToString)
+                If nextNetworkComponents.Length > 1 Then networkList.Rows.Add(nextNetworkComponents(0), nextNetworkComponents(1))
             End While
             networkNames.Close()
 
@@ -117,11 +117,11 @@ Public Class main
 
     Private Sub ContactList_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactList.SelectionChangeCommitted
         ' SelectedIndex is -1 when no contact is chosen, and then nothing is filled in.
-        If ContactList.SelectedIndex.ToString > -1 Then
+        If ContactList.SelectedIndex > -1 Then
             NetworkBox.Text = ""
-            NumberBox.Text = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(1).ToString
-            NetworkBox.SelectedText = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(2).ToString
-            NetworkBox.SelectedValue = My.Settings.ContactList.Rows(ContactList.SelectedIndex.ToString)(3).ToString
+            NumberBox.Text = My.Settings.ContactList.Rows(ContactList.SelectedIndex)(1).ToString
+            NetworkBox.SelectedText = My.Settings.ContactList.Rows(ContactList.SelectedIndex)(2).ToString
+            NetworkBox.SelectedValue = My.Settings.ContactList.Rows(ContactList.SelectedIndex)(3).ToString
         End If
     End Sub
 
@@ -130,15 +130,15 @@ Public Class main
             Dim sendMail As MailMessage = New MailMessage
             ' A Name setting that cannot form a valid address makes MailAddress throw before
             ' anything is sent.
-            sendMail.From = New MailAddress(My.Settings.Name.ToString() & "@textapp.example", My.Settings.Name.ToString)
-            sendMail.To.Add(NumberBox.Text.ToString & NetworkBox.SelectedValue.ToString)
-            sendMail.Subject = My.Settings.Name.ToString
+            sendMail.From = New MailAddress(My.Settings.Name & "@textapp.example", My.Settings.Name)
+            sendMail.To.Add(NumberBox.Text & NetworkBox.SelectedValue.ToString)
+            sendMail.Subject = My.Settings.Name
             sendMail.IsBodyHtml = False
-            sendMail.Body = MessageBox.Text.ToString
-            Dim client As SmtpClient = New SmtpClient(My.Settings.Server.ToString, My.Settings.Port.ToString)
-            client.Credentials = New NetworkCredential(My.Settings.Username.ToString, My.Settings.Password.ToString)
+            sendMail.Body = MessageBox.Text
+            Dim client As SmtpClient = New SmtpClient(My.Settings.Server, My.Settings.Port)
+            client.Credentials = New NetworkCredential(My.Settings.Username, My.Settings.Password)
             ' A login goes to the server only over TLS (STARTTLS).
-            client.EnableSsl = My.Settings.Username.ToString <> ""
+            client.EnableSsl = My.Settings.Username <> ""
             client.Send(sendMail)
             MessageBox.Text = ""
             MsgBox("Message sent!", MsgBoxStyle.Information, Nothing)

@@ -12,11 +12,11 @@ Public Class settings
     Private Sub settings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AvailableList.DataSource = main.networkList
         SelectedList.DataSource = main.userList
-        ServerBox.Text = My.Settings.Server.ToString
-        PortBox.Text = My.Settings.Port.ToString
-        UsernameBox.Text = My.Settings.Username.ToString
-        PasswordBox.Text = My.Settings.Password.ToString
-        NameBox.Text = My.Settings.Name.ToString
+        ServerBox.Text = My.Settings.Server
+        PortBox.Text = My.Settings.Port
+        UsernameBox.Text = My.Settings.Username
+        PasswordBox.Text = My.Settings.Password
+        NameBox.Text = My.Settings.Name
 
         ' The column order here matches the value order in AddServerButton_Click.
         If IsNothing(My.Settings.ServerList) Then
@@ -98,17 +98,17 @@ Public Class settings
 
     Private Sub AcceptButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcceptButton.Click
         My.Settings.NetworkList = main.userList
-        My.Settings.Server = ServerBox.Text.ToString
-        My.Settings.Port = PortBox.Text.ToString
-        My.Settings.Username = UsernameBox.Text.ToString
-        My.Settings.Password = PasswordBox.Text.ToString
+        My.Settings.Server = ServerBox.Text
+        My.Settings.Port = PortBox.Text
+        My.Settings.Username = UsernameBox.Text
+        My.Settings.Password = PasswordBox.Text
         My.Settings.Name = NameBox.Text
         My.Settings.ServerList = ServerList
         Me.Close()
     End Sub
 
     Private Sub AddServerButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddServerButton.Click
-        ServerList.Rows.Add(ServerComboBox.Text.ToString, ServerBox.Text.ToString, PortBox.Text.ToString, NameBox.Text.ToString, UsernameBox.Text.ToString, PasswordBox.Text.ToString)
+        ServerList.Rows.Add(ServerComboBox.Text, ServerBox.Text, PortBox.Text, NameBox.Text, UsernameBox.Text, PasswordBox.Text)
         ' Selecting the new last entry fires SelectedIndexChanged, which reloads the boxes from
         ' the row just added.
         ServerComboBox.SelectedIndex = ServerComboBox.Items.Count - 1
@@ -147,11 +147,11 @@ Public Class settings
             NameBox.Text = ServerList.Rows(ServerComboBox.SelectedIndex).Item("Name").ToString
         Else
             'reset to default
-            ServerBox.Text = My.Settings.Server.ToString
-            PortBox.Text = My.Settings.Port.ToString
-            UsernameBox.Text = My.Settings.Username.ToString
-            PasswordBox.Text = My.Settings.Password.ToString
-            NameBox.Text = My.Settings.Name.ToString
+            ServerBox.Text = My.Settings.Server
+            PortBox.Text = My.Settings.Port
+            UsernameBox.Text = My.Settings.Username
+            PasswordBox.Text = My.Settings.Password
+            NameBox.Text = My.Settings.Name
 
         End If
         
