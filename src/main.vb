@@ -61,19 +61,18 @@ Public Class main
 
             ''Check if rows present in userList and match them to their existence in networkList, then remove those rows.
             If userList.Rows.Count > 0 Then
-                Dim i As Integer
-                Dim userListRemove As Integer = 0
-                Dim rowFound As Integer
+                Dim rowsRemoved As Integer
+                Dim rowIndex As Integer
 
                 ' Drops from networkList every network whose Name already appears in the user's
-                ' saved list, so only networks not yet added remain there. i counts removals so
-                ' that rowFound - i still points at the same row after earlier rows have shifted
-                ' up.
-                For rowFound = 0 To networkList.Rows.Count - userListRemove - 1
+                ' saved list, so only networks not yet added remain there. rowsRemoved counts
+                ' removals so that rowIndex - rowsRemoved still points at the same row after
+                ' earlier rows have shifted up.
+                For rowIndex = 0 To networkList.Rows.Count - 1
                     For Each userListRow As DataRow In My.Settings.NetworkList.Rows
-                        If networkList.Rows(rowFound - i)(0).ToString = userListRow(0).ToString Then
-                            networkList.Rows.RemoveAt(rowFound - i)
-                            i += 1
+                        If networkList.Rows(rowIndex - rowsRemoved)(0).ToString = userListRow(0).ToString Then
+                            networkList.Rows.RemoveAt(rowIndex - rowsRemoved)
+                            rowsRemoved += 1
                             Exit For
                         End If
                     Next
